@@ -27,8 +27,8 @@ Module ModuleINI
         Dim xappl As String
 
         xappl = System.Reflection.Assembly.GetExecutingAssembly().Location
-        ' Folder of the assembly, without the trailing backslash.
-        xappl = xappl.Substring(0, xappl.LastIndexOf("\"))
+        ' Folder of the assembly, without the trailing directory separator.
+        xappl = xappl.Substring(0, xappl.LastIndexOf(IO.Path.DirectorySeparatorChar))
 
         Return xappl
     End Function

@@ -1,0 +1,2 @@
+Public Class CRegia
+End Class
