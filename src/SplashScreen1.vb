@@ -10,17 +10,17 @@ Partial Public NotInheritable Class SplashScreen1
     ''' </summary>
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        '     REM  Set up the dialog text at runtime according to the application's assembly information.  
+        ' Set up the dialog text at runtime according to the application's assembly information.
 
         If My.Application.Info.Title <> "" Then
             ApplicationTitle.Text = My.Application.Info.Title
         Else
-            '      REM  If the application title is missing, use the application name, without the extension
+            ' If the application title is missing, use the application name, without the extension
             ApplicationTitle.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
 
-        '     REM  Format the version information using the text set into the Version control at design time as the
-        '     REM  formatting string.  This allows for effective localization if desired.
+        ' Format the version information using the text set into the Version control at design time as the
+        ' formatting string.  This allows for effective localization if desired.
 
         Version.Text = System.String.Format(Version.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
 
